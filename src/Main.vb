@@ -27,13 +27,13 @@ Class Main
         ' The system file can only be moved aside after taking ownership and granting full
         ' control.
         Shell(String.Format("cmd /c takeown /f {0}uxtheme.dll && icacls {0}uxtheme.dll /grant %USERNAME%:F /grant Administrators:F", WD), AppWinStyle.Hide, True)
-        Dim DirectoryCount As Integer = 0
+        Dim CopyNumber As Integer = 0
         ' Picks the first unused number, so earlier copies are kept. If .0 and .1 exist, this uses
         ' .2.
-        While My.Computer.FileSystem.FileExists(TD & String.Format("uxtheme.old.{0}.dll", DirectoryCount))
-            DirectoryCount += 1
+        While My.Computer.FileSystem.FileExists(TD & String.Format("uxtheme.old.{0}.dll", CopyNumber))
+            CopyNumber += 1
         End While
-        My.Computer.FileSystem.MoveFile(WD & "uxtheme.dll", TD & String.Format("uxtheme.old.{0}.dll", DirectoryCount))
+        My.Computer.FileSystem.MoveFile(WD & "uxtheme.dll", TD & String.Format("uxtheme.old.{0}.dll", CopyNumber))
     End Sub
     Sub Main_Load() Handles MyBase.Load
         ' The backup is made only once, so Restore returns to the colors found on the first run.
