@@ -1,25 +1,25 @@
 Class Main
     Dim WD = Environ("windir") & "\system32\"
     Dim TD = Environ("temp") & "\MUCC\"
-    Dim Colors() As Integer
+    Dim Offsets() As Integer
     Sub ReloadColors()
         Dim file As System.IO.FileStream = IO.File.OpenRead(WD & "uxtheme.dll")
-        file.Position = Colors(0)
+        file.Position = Offsets(0)
         ' The three ReadByte calls run left to right, giving R, G and B from consecutive bytes.
         tb1.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
-        file.Position = Colors(27)
+        file.Position = Offsets(27)
         tb2.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
-        file.Position = Colors(28)
+        file.Position = Offsets(28)
         tb3.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
-        file.Position = Colors(1)
+        file.Position = Offsets(1)
         tb4.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
-        file.Position = Colors(29)
+        file.Position = Offsets(29)
         tb5.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
-        file.Position = Colors(6)
+        file.Position = Offsets(6)
         tb6.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
-        file.Position = Colors(26)
+        file.Position = Offsets(26)
         tb7.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
-        file.Position = Colors(11)
+        file.Position = Offsets(11)
         tb8.BackColor = Color.FromArgb(file.ReadByte, file.ReadByte, file.ReadByte)
         file.Close()
     End Sub
@@ -41,9 +41,9 @@ Class Main
         If Environ("PROCESSOR_ARCHITECTURE") = "x86" Then
             ' The x86 table has 31 offsets and the x64 table has 30, so index 30 exists only on
             ' x86. Each offset marks three bytes in R, G, B order.
-            Colors = New Integer() {216944, 217028, 217120, 217124, 217188, 217200, 217044, 217128, 217152, 217184, 217196, 217036, 217136, 217144, 217148, 217156, 217160, 217164, 217168, 217172, 217176, 217180, 217192, 217204, 217208, 217212, 217052, 216948, 216952, 216956, 217116}
+            Offsets = New Integer() {216944, 217028, 217120, 217124, 217188, 217200, 217044, 217128, 217152, 217184, 217196, 217036, 217136, 217144, 217148, 217156, 217160, 217164, 217168, 217172, 217176, 217180, 217192, 217204, 217208, 217212, 217052, 216948, 216952, 216956, 217116}
         Else
-            Colors = New Integer() {618288, 618372, 618464, 618468, 618532, 618544, 618388, 618472, 618496, 618528, 618540, 618380, 618480, 618488, 618492, 618500, 618504, 618508, 618512, 618516, 618520, 618524, 618536, 618548, 618552, 618556, 618396, 618292, 618296, 618300}
+            Offsets = New Integer() {618288, 618372, 618464, 618468, 618532, 618544, 618388, 618472, 618496, 618528, 618540, 618380, 618480, 618488, 618492, 618500, 618504, 618508, 618512, 618516, 618520, 618524, 618536, 618548, 618552, 618556, 618396, 618292, 618296, 618300}
         End If
         ReloadColors()
     End Sub
@@ -62,9 +62,9 @@ Class Main
         Dim file As System.IO.FileStream = IO.File.OpenWrite(TD & "uxtheme.dll")
         Dim pos As Integer
         Dim index As Integer
-        For Each pos In Colors
+        For Each pos In Offsets
             file.Position = pos
-            index = Array.IndexOf(Colors, pos)
+            index = Array.IndexOf(Offsets, pos)
             ' Several offsets share one swatch, so each swatch's color is written to every offset
             ' in its group. For example, tb4 fills indexes 1 to 5.
             If index = 0 Or index = 30 Then
